@@ -14,7 +14,7 @@ namespace QuasaVia
 	/// TypeLibType value 2 is the FCanCreate flag. ClassInterfaceType.None means callers reach the
 	/// members through the implemented interfaces rather than through a generated class interface.
 	/// </summary>
-	[TypeLibType((short)2)]
+	[TypeLibType(TypeLibTypeFlags.FCanCreate)]
 	[Guid("7162005E-E2D3-6894-439C-2598D1947150")]
 	[ClassInterface(ClassInterfaceType.None)]
 	[ComImport]

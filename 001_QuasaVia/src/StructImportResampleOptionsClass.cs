@@ -9,7 +9,7 @@ using System.Runtime.CompilerServices;
 
 namespace QuasaVia
 {
-	[TypeLibType((short)2)]
+	[TypeLibType(TypeLibTypeFlags.FCanCreate)]
 	[Guid("71620061-E2D3-6894-439C-2598D1947150")]
 	[ClassInterface(ClassInterfaceType.None)]
 	[ComImport]
