@@ -41,7 +41,6 @@ Err_RegKey:
         Dim fso
         Dim scal3Path
         Dim outDir As String
-        Dim msgResult As Integer
 
         Dim cyrofen As QuasaVia.Application
         Dim doc
@@ -150,13 +149,13 @@ Err_RegKey:
         If RegKeyExists(key & "\import_path") Then
             outDir = Shell.RegRead(key & "\import_path")
         Else
-            msgResult = MsgBox("Please run Sure Cuts A Lot first (Err 2)")
+            MsgBox("Please run Sure Cuts A Lot first (Err 2)")
             Exit Sub
         End If
 
         ' The value exists but is empty, so there is no folder to write to.
         If Len(outDir) = 0 Then
-            msgResult = MsgBox("Please run Sure Cuts A Lot first (Err 10)")
+            MsgBox("Please run Sure Cuts A Lot first (Err 10)")
             Exit Sub
         End If
 
@@ -170,14 +169,14 @@ Err_RegKey:
         If RegKeyExists(key & "\app_path") Then
             appPath = Shell.RegRead(key & "\app_path")
         Else
-            msgResult = MsgBox("Please run Sure Cuts A Lot first (Err 15)")
+            MsgBox("Please run Sure Cuts A Lot first (Err 15)")
             Exit Sub
         End If
 
         scal3Path = appPath & "\import.exe"
 
         If Not fso.FileExists( scal3Path ) Then
-            msgResult = MsgBox("Sure Cuts A Lot is missing a component. Please reinstall")
+            MsgBox("Sure Cuts A Lot is missing a component. Please reinstall")
             Exit Sub
         End If
 
@@ -212,7 +211,7 @@ Err_RegKey:
                 Dim cmd
                 ' The path is quoted because it may contain spaces. "cyrofen" matches the base name
                 ' of cyrofen.svg above, so change both together.
-                cmd = (Chr(34) & scal3Path & Chr(34) & " /P scal3pro /F cyrofen")
+                cmd = ControlChars.Quote & scal3Path & ControlChars.Quote & " /P scal3pro /F cyrofen"
 
                 ' Window style 6 starts the importer minimized. True blocks until it exits.
                 Shell.Run( cmd, 6, true )
